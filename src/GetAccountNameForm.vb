@@ -1,0 +1,2 @@
+Public Class GetAccountNameForm
+End Class
