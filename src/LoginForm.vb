@@ -41,14 +41,16 @@ Public Class LoginForm
                         Dim searchString3 As String = "<div class=""profile_header_badgeinfo_badge_area"">"
 
                         ' Inserts just after the opening actions tag: a tag found at 100 is 36
-                        ' characters long, so the resource goes in at 136.
-                        pageHTML = pageHTML.Insert(foundAt2 + index2, My.Resources.ProfileHeaderActions.ToString())
+                        ' characters long, so the resource goes in at 136. A page without the
+                        ' actions div is left as it is.
+                        If foundAt2 >= 0 Then pageHTML = pageHTML.Insert(foundAt2 + index2, My.Resources.ProfileHeaderActions.ToString())
 
                         ' Removes from the start of the badge area up to the position where the
                         ' actions div began. foundAt2 still holds after the insert because the
-                        ' insert lies after it. This needs the badge area to come before the
-                        ' actions div.
-                        pageHTML = pageHTML.Remove(pageHTML.IndexOf(searchString3), (foundAt2 - pageHTML.IndexOf(searchString3)))
+                        ' insert lies after it. This is skipped unless the badge area comes
+                        ' before the actions div.
+                        Dim foundAt3 As Integer = pageHTML.IndexOf(searchString3)
+                        If foundAt3 >= 0 AndAlso foundAt3 < foundAt2 Then pageHTML = pageHTML.Remove(foundAt3, (foundAt2 - foundAt3))
 
                         ' The relative path resolves against the working directory and is
                         ' overwritten on every login.

@@ -2,7 +2,7 @@
 ' It listens on 127.0.0.1 only and is used as the program's HTTP proxy
 ' (http_proxy=http://127.0.0.1:PORT), so requests arrive in absolute form. Its answers are
 ' computed from the request and the profiles in profiles.txt
-' (name, steamID64, onlineState, memberSince, realname; tab-separated).
+' (name, steamID64, onlineState, memberSince, realname, privacyState; tab-separated).
 Public Module SteamStub
     Sub Main(args As String())
         Dim listener As New TcpListener(IPAddress.Loopback, If(args.Length > 0, CInt(args(0)), 8085))
@@ -40,7 +40,8 @@ Public Module SteamStub
                 End If
                 If p Is Nothing OrElse uri.Query <> "" Then Return Nothing
                 type = "text/html"
-                Return Encoding.UTF8.GetBytes($"<html><body><h1>{p(0)}</h1><div class=""profile_header_badgeinfo_badge_area"">Badges</div><div class=""profile_header_actions""></div></body></html>")
+                Dim header = If(p(5) = "private", "<div class=""profile_private_info"">This profile is private.</div>", "<div class=""profile_header_badgeinfo_badge_area"">Badges</div><div class=""profile_header_actions""></div>")
+                Return Encoding.UTF8.GetBytes($"<html><body><h1>{p(0)}</h1>{header}</body></html>")
             Case "api.steampowered.com"
                 If uri.AbsolutePath <> "/ISteamUser/GetPlayerSummaries/v0002/" Then Return Nothing
                 Dim id = Regex.Match(uri.Query, "steamids=(\d+)").Groups(1).Value

@@ -46,6 +46,7 @@ Public Class AppTests
         listener.Start()
         Call New Threading.Thread(Sub() SteamStub.Serve(listener)) With {.IsBackground = True}.Start()
         Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        MyProject.Forms.MainForm.AvatarPic.WaitOnLoad = True
         Dim login = MyProject.Forms.LoginForm
         login.Show()
         login.UsernameTextBox.Text = "maxmuster"
@@ -60,5 +61,10 @@ Public Class AppTests
         Dim page = IO.File.ReadAllText("test.html")
         Assert.Contains(Resources.ProfileHeaderActions, page)
         Assert.DoesNotContain("profile_header_badgeinfo_badge_area", page)
+        login = MyProject.Forms.LoginForm
+        login.Show()
+        login.UsernameTextBox.Text = "erika"
+        login.OK_btn.PerformClick()
+        Assert.DoesNotContain(Resources.ProfileHeaderActions, IO.File.ReadAllText("test.html"))
     End Sub
 End Class
