@@ -33,24 +33,24 @@ Public Class LoginForm
                     Using reader As StreamReader = New StreamReader(response.GetResponseStream)
                         Dim pageHTML As String = reader.ReadToEnd
                         '<div class="profile_header_actions">
-                        Dim searchString2 As String = "<div class=""profile_header_actions"">"
-                        Dim foundAt2 As Integer = pageHTML.IndexOf(searchString2)
-                        Dim index2 As Integer = searchString2.Length
+                        Dim actionsTag As String = "<div class=""profile_header_actions"">"
+                        Dim actionsAt As Integer = pageHTML.IndexOf(actionsTag)
+                        Dim actionsTagLength As Integer = actionsTag.Length
 
                         '<div class="profile_header_badgeinfo_badge_area">
-                        Dim searchString3 As String = "<div class=""profile_header_badgeinfo_badge_area"">"
+                        Dim badgeAreaTag As String = "<div class=""profile_header_badgeinfo_badge_area"">"
 
                         ' Inserts just after the opening actions tag: a tag found at 100 is 36
                         ' characters long, so the resource goes in at 136. A page without the
                         ' actions div is left as it is.
-                        If foundAt2 >= 0 Then pageHTML = pageHTML.Insert(foundAt2 + index2, My.Resources.ProfileHeaderActions.ToString())
+                        If actionsAt >= 0 Then pageHTML = pageHTML.Insert(actionsAt + actionsTagLength, My.Resources.ProfileHeaderActions.ToString())
 
                         ' Removes from the start of the badge area up to the position where the
-                        ' actions div began. foundAt2 still holds after the insert because the
+                        ' actions div began. actionsAt still holds after the insert because the
                         ' insert lies after it. This is skipped unless the badge area comes
                         ' before the actions div.
-                        Dim foundAt3 As Integer = pageHTML.IndexOf(searchString3)
-                        If foundAt3 >= 0 AndAlso foundAt3 < foundAt2 Then pageHTML = pageHTML.Remove(foundAt3, (foundAt2 - foundAt3))
+                        Dim badgeAreaAt As Integer = pageHTML.IndexOf(badgeAreaTag)
+                        If badgeAreaAt >= 0 AndAlso badgeAreaAt < actionsAt Then pageHTML = pageHTML.Remove(badgeAreaAt, (actionsAt - badgeAreaAt))
 
                         ' The relative path resolves against the working directory and is
                         ' overwritten on every login.
