@@ -35,7 +35,6 @@ Public Class LoginForm
                         '<div class="profile_header_actions">
                         Dim actionsTag As String = "<div class=""profile_header_actions"">"
                         Dim actionsAt As Integer = pageHTML.IndexOf(actionsTag)
-                        Dim actionsTagLength As Integer = actionsTag.Length
 
                         '<div class="profile_header_badgeinfo_badge_area">
                         Dim badgeAreaTag As String = "<div class=""profile_header_badgeinfo_badge_area"">"
@@ -43,14 +42,14 @@ Public Class LoginForm
                         ' Inserts just after the opening actions tag: a tag found at 100 is 36
                         ' characters long, so the resource goes in at 136. A page without the
                         ' actions div is left as it is.
-                        If actionsAt >= 0 Then pageHTML = pageHTML.Insert(actionsAt + actionsTagLength, My.Resources.ProfileHeaderActions.ToString())
+                        If actionsAt >= 0 Then pageHTML = pageHTML.Insert(actionsAt + actionsTag.Length, My.Resources.ProfileHeaderActions)
 
                         ' Removes from the start of the badge area up to the position where the
                         ' actions div began. actionsAt still holds after the insert because the
                         ' insert lies after it. This is skipped unless the badge area comes
                         ' before the actions div.
                         Dim badgeAreaAt As Integer = pageHTML.IndexOf(badgeAreaTag)
-                        If badgeAreaAt >= 0 AndAlso badgeAreaAt < actionsAt Then pageHTML = pageHTML.Remove(badgeAreaAt, (actionsAt - badgeAreaAt))
+                        If badgeAreaAt >= 0 AndAlso badgeAreaAt < actionsAt Then pageHTML = pageHTML.Remove(badgeAreaAt, actionsAt - badgeAreaAt)
 
                         ' The relative path resolves against the working directory and is
                         ' overwritten on every login.
